@@ -20,7 +20,7 @@ Module Subroutines
             node.Name = f
             ' Trim strips these characters from both ends, so "C:\Bookmarks\News.url" becomes
             ' "\News.url", then "News.ur", "News.u", "News." and finally "News".
-            node.Text = f.Remove(0, ParentFolder.Length).Trim("l", "\").Trim("r").Trim("u").Trim(".")
+            node.Text = f.Remove(0, ParentFolder.Length).Trim("l", "\", "/").Trim("r").Trim("u").Trim(".")
             If f.EndsWith("url") Then
                 RootNode.Nodes.Add(node)
             End If
@@ -33,7 +33,7 @@ Module Subroutines
                 Dim TopNode As New TreeNode
                 TopNode.Name = Folder
                 ' The + 1 also drops the separator after the parent path.
-                TopNode.Text = Folder.Remove(0, Directory.GetParent(Folder).ToString.Length + 1)
+                TopNode.Text = Folder.Remove(0, Directory.GetParent(Folder).ToString.Length + 1).Trim("/")
                 TopNode.ImageIndex = 1
                 TopNode.SelectedImageIndex = 1
                 ParentNode.Nodes.Add(TopNode)
@@ -68,7 +68,7 @@ Module Subroutines
         For Each f In Directory.GetFiles(Folder)
             Dim node As New TreeNode
             node.Name = f
-            node.Text = f.Remove(0, Folder.Length).Trim("l", "\").Trim("r").Trim("u").Trim(".")
+            node.Text = f.Remove(0, Folder.Length).Trim("l", "\", "/").Trim("r").Trim("u").Trim(".")
             node.ImageIndex = 0
             node.SelectedImageIndex = 0
             If f.EndsWith("url") Then
@@ -133,7 +133,7 @@ Module Subroutines
     Public Sub LoadRecentMenu(ByVal RecentMenu As ToolStripMenuItem)
         Dim r As Integer
         For Each g In Words
-            RecentMenu.DropDownItems.Add(g.Remove(0, CInt("&" + r.ToString & Directory.GetParent(g).ToString.Length)).Trim("l", "\").Trim("r").Trim("u").Trim(".")).Name = g.ToString
+            RecentMenu.DropDownItems.Add(g.Remove(0, Directory.GetParent(g).ToString.Length).Trim("l", "\", "/").Trim("r").Trim("u").Trim(".")).Name = g.ToString
 
         Next
     End Sub

@@ -13,6 +13,7 @@ Public Class frmStartup
         Else
             My.Settings.BookmarkPath = txtLocation.Text & "\"
         End If
+        My.Computer.FileSystem.CreateDirectory(My.Settings.BookmarkPath)
         My.Settings.FirstRun = False
         frmMain.Show()
         Me.Close()

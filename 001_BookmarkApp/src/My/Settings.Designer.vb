@@ -104,7 +104,8 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("10")>  _
         Public Property RecentBookmarksNumber() As Integer
             Get
                 Return CType(Me("RecentBookmarksNumber"),Integer)
