@@ -44,7 +44,7 @@ Public Class frmMain
     End Sub
 
     Private Sub NewBookmarkToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewBookmarkToolStripMenuItem.Click, tlsBtnNew.Click
-        frmNewBookmark.ShowDialog()
+        frmNewBookmark.Show()
     End Sub
 
     ''' <summary>
@@ -52,7 +52,7 @@ Public Class frmMain
     ''' </summary>
     Private Sub MoveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MoveToolStripMenuItem.Click, tlsBtnMove.Click
         If trvBookmarks.SelectedNode IsNot Nothing AndAlso trvBookmarks.SelectedNode.Parent IsNot Nothing Then
-            frmMoveBookmark.ShowDialog()
+            frmMoveBookmark.Show()
         End If
     End Sub
 
@@ -74,11 +74,11 @@ Public Class frmMain
     End Sub
 
     Private Sub OptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OptionsToolStripMenuItem.Click
-        frmOptions.ShowDialog()
+        frmOptions.Show()
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        frmAbout.ShowDialog()
+        frmAbout.Show()
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click

@@ -28,18 +28,6 @@ Public Class JobTests
         File.WriteAllText(FileName, "[InternetShortcut]" & vbCrLf & "URL=" & Address & vbCrLf)
     End Sub
 
-    ''' <summary>Runs Act the next time the dialog is shown, inside its modal loop.</summary>
-    Friend Shared Sub WhenShown(Dialog As Form, Act As Action)
-        Dim Handler As EventHandler = Nothing
-        Handler = Sub(s, e)
-                      If Dialog.Visible Then
-                          RemoveHandler Dialog.VisibleChanged, Handler
-                          Dialog.BeginInvoke(Act)
-                      End If
-                  End Sub
-        AddHandler Dialog.VisibleChanged, Handler
-    End Sub
-
     Private ReadOnly Property TopNode As TreeNode
         Get
             Return Main.trvBookmarks.Nodes(0)
@@ -50,10 +38,10 @@ Public Class JobTests
     Public Sub FirstStartCreatesTheChosenFolderAndLoadsTheTree()
         Dim Chosen As String = Root & "/New"
         My.Settings.FirstRun = True
-        WhenShown(My.Forms.frmStartup, Sub()
-                                           My.Forms.frmStartup.txtLocation.Text = Chosen
-                                           My.Forms.frmStartup.btnOK.PerformClick()
-                                       End Sub)
+        AddHandler My.Forms.frmStartup.Shown, Sub()
+                                                  My.Forms.frmStartup.txtLocation.Text = Chosen
+                                                  My.Forms.frmStartup.btnOK.PerformClick()
+                                              End Sub
         GetType(My.MyApplication).GetMethod("MyApplication_Startup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(My.Application, {Nothing, Nothing})
         Assert.True(Directory.Exists(Chosen))
         Assert.False(My.Settings.FirstRun)
@@ -129,26 +117,22 @@ Public Class JobTests
 
     <Fact>
     Public Sub NewBookmarkWritesTheShortcutInTheChosenFolder()
-        WhenShown(My.Forms.frmNewBookmark, Sub()
-                                               With My.Forms.frmNewBookmark
-                                                   .txtNewBookmarkName.Text = "Docs"
-                                                   .txtNewBookmarkWebsite.Text = "http://127.0.0.1/docs"
-                                                   .cmbFolders.SelectedIndex = 0
-                                                   .btnSubmit.PerformClick()
-                                               End With
-                                           End Sub)
         Main.NewBookmarkToolStripMenuItem.PerformClick()
+        With My.Forms.frmNewBookmark
+            .txtNewBookmarkName.Text = "Docs"
+            .txtNewBookmarkWebsite.Text = "http://127.0.0.1/docs"
+            .cmbFolders.SelectedIndex = 0
+            .btnSubmit.PerformClick()
+        End With
         Assert.Equal({"[InternetShortcut]", "URL=http://127.0.0.1/docs"}, File.ReadAllLines(Root & "/Work/Docs.url").Where(Function(l) l <> "").ToArray())
         Assert.Equal("Docs", TopNode.Nodes(0).Nodes(1).Text)
     End Sub
 
     Private Sub MoveSelectedTo(Node As TreeNode, Folder As String)
         Main.trvBookmarks.SelectedNode = Node
-        WhenShown(My.Forms.frmMoveBookmark, Sub()
-                                                My.Forms.frmMoveBookmark.cmbFolders.SelectedIndex = My.Forms.frmMoveBookmark.cmbFolders.FindStringExact(Folder)
-                                                My.Forms.frmMoveBookmark.btnOK.PerformClick()
-                                            End Sub)
         Main.MoveToolStripMenuItem.PerformClick()
+        My.Forms.frmMoveBookmark.cmbFolders.SelectedIndex = My.Forms.frmMoveBookmark.cmbFolders.FindStringExact(Folder)
+        My.Forms.frmMoveBookmark.btnOK.PerformClick()
     End Sub
 
     <Fact>
@@ -193,24 +177,20 @@ Public Class JobTests
     <Fact>
     Public Sub OptionsStoreTheRecentCountAndRebuildTheMenu()
         File.WriteAllText(RecentFile, TopNode.Nodes(1).Name & vbCrLf & TopNode.Nodes(0).Nodes(0).Name & vbCrLf)
-        WhenShown(My.Forms.frmOptions, Sub()
-                                           My.Forms.frmOptions.nudRecentBookmarks.Value = 1
-                                           My.Forms.frmOptions.btnOK.PerformClick()
-                                       End Sub)
         Main.OptionsToolStripMenuItem.PerformClick()
+        My.Forms.frmOptions.nudRecentBookmarks.Value = 1
+        My.Forms.frmOptions.btnOK.PerformClick()
         Assert.Equal(1, My.Settings.RecentBookmarksNumber)
         Assert.Equal(1, Main.RecentToolStripMenuItem.DropDownItems.Count)
     End Sub
 
     <Fact>
     Public Sub AboutShowsTheProductAndExitClosesTheWindow()
-        Dim Shown As String = Nothing
-        WhenShown(My.Forms.frmAbout, Sub()
-                                         Shown = My.Forms.frmAbout.LabelProductName.Text
-                                         My.Forms.frmAbout.OKButton.PerformClick()
-                                     End Sub)
         Main.AboutToolStripMenuItem.PerformClick()
-        Assert.Equal(My.Application.Info.ProductName, Shown)
+        Dim About As frmAbout = My.Forms.frmAbout
+        Assert.Equal(My.Application.Info.ProductName, About.LabelProductName.Text)
+        About.OKButton.PerformClick()
+        Assert.False(About.Visible)
         Main.Show()
         Main.ExitToolStripMenuItem.PerformClick()
         Assert.False(Main.Visible)
