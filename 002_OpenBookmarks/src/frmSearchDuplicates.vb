@@ -122,7 +122,7 @@ Public Class frmSearchDuplicates
 
     Public Function CheckIfBookmarkAlreadyFlagged(ByVal Bookmark As String) As Boolean
         Dim NewItem As New ListViewItem
-        Dim lstviewItems As New ListView.ListViewItemCollection(lstviewDuplicates)
+        Dim lstviewItems As ListView.ListViewItemCollection = lstviewDuplicates.Items
         For Each NewItem In lstviewItems
             If NewItem.Name = Bookmark Then
                 Return True

@@ -28,7 +28,7 @@ Partial Friend Class MyApplication
         frmMain.tlsBktoolbar.Location = My.Settings.ToolbarPosition
         ' FileSystemWatcher.Path rejects an empty or missing folder, and this runs outside the Try
         ' above.
-        frmMain.fsWatcher.Path = FavoritesFolder
+        frmMain.fsWatcher.Path = Path.GetFullPath(FavoritesFolder)
         'Show the notify icon
         frmMain.icoTray.Visible = My.Settings.EnableTray
         'Hide the dead bookmark search if experimental features are not enabled
