@@ -35,6 +35,7 @@ Partial Class frmMain
         Me.FindDuplicatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FindDeadBookmarksToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CheckForUpdatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.tlsBktoolbar = New System.Windows.Forms.ToolStrip
         Me.tlsBtnNew = New System.Windows.Forms.ToolStripButton
         Me.tlsBtnOpen = New System.Windows.Forms.ToolStripButton
@@ -108,7 +109,7 @@ Partial Class frmMain
         '
         'ToolsToolStripMenuItem
         '
-        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FindDuplicatesToolStripMenuItem, Me.FindDeadBookmarksToolStripMenuItem, Me.OptionsToolStripMenuItem})
+        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FindDuplicatesToolStripMenuItem, Me.FindDeadBookmarksToolStripMenuItem, Me.OptionsToolStripMenuItem, Me.CheckForUpdatesToolStripMenuItem})
         Me.ToolsToolStripMenuItem.Name = "ToolsToolStripMenuItem"
         Me.ToolsToolStripMenuItem.Text = "&Tools"
         '
@@ -126,6 +127,11 @@ Partial Class frmMain
         '
         Me.OptionsToolStripMenuItem.Name = "OptionsToolStripMenuItem"
         Me.OptionsToolStripMenuItem.Text = "&Options"
+        '
+        'CheckForUpdatesToolStripMenuItem
+        '
+        Me.CheckForUpdatesToolStripMenuItem.Name = "CheckForUpdatesToolStripMenuItem"
+        Me.CheckForUpdatesToolStripMenuItem.Text = "Check for &Updates"
         '
         'tlsBktoolbar
         '
@@ -217,6 +223,7 @@ Partial Class frmMain
     Friend WithEvents FindDuplicatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FindDeadBookmarksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tlsBktoolbar As System.Windows.Forms.ToolStrip
     Friend WithEvents tlsBtnNew As System.Windows.Forms.ToolStripButton
     Friend WithEvents tlsBtnOpen As System.Windows.Forms.ToolStripButton

@@ -115,6 +115,13 @@ Public Class frmMain
         frmOptions.Show()
     End Sub
 
+    ''' <summary>
+    ''' The same address as the check at start, but it also says when the program is up to date.
+    ''' </summary>
+    Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
+        CheckForUpdates("http://update.galrofen.example/OpenBookmarks.ini", False)
+    End Sub
+
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         ExitRequested = True
         Me.Close()
