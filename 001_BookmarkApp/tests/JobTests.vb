@@ -146,8 +146,18 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub DeleteRemovesABookmarkAndAFolderButNotTheRoot()
+    Public Sub DeleteAsksFirstAndRemovesABookmarkAndAFolderButNotTheRoot()
+        My.Settings.WarnOnDelete = True
+        Dim Answer As New Timer With {.Interval = 200}
+        AddHandler Answer.Tick, Sub()
+                                    Answer.Stop()
+                                    Application.OpenForms.Cast(Of Form).Single(Function(f) f.Text = "Delete").DialogResult = DialogResult.No
+                                End Sub
+        Answer.Start()
         Main.trvBookmarks.SelectedNode = TopNode.Nodes(1)
+        Main.DeleteToolStripMenuItem.PerformClick()
+        Assert.True(File.Exists(Root & "/Alpha.url"))
+        My.Settings.WarnOnDelete = False
         Main.DeleteToolStripMenuItem.PerformClick()
         Assert.False(File.Exists(Root & "/Alpha.url"))
         Main.trvBookmarks.SelectedNode = TopNode.Nodes(0)
@@ -169,9 +179,11 @@ Public Class JobTests
         Main.ImportToolStripMenuItem.PerformClick()
         Assert.True(File.Exists(Root & "/Links/News.url"))
         Assert.Equal("Links", TopNode.Nodes(0).Text)
+        Dim Copies As Integer = 0
+        AddHandler My.Forms.frmImportProgress.Load, Sub() Copies += 1
         FavoritesFolder = "\" & Home & "\Favorites"
         ImportInternetExplorerBookmarks(FavoritesFolder)
-        Assert.False(My.Forms.frmImportProgress.Visible)
+        Assert.Equal(0, Copies)
     End Sub
 
     <Fact>

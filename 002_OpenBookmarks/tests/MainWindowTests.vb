@@ -205,8 +205,18 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub DeleteRemovesABookmarkAndAFolderButNotTheTop()
+    Public Sub DeleteAsksFirstAndRemovesABookmarkAndAFolderButNotTheTop()
+        My.Settings.WarnOnDelete = True
+        Dim Answer As New Timer With {.Interval = 200}
+        AddHandler Answer.Tick, Sub()
+                                    Answer.Stop()
+                                    Application.OpenForms.Cast(Of Form).Single(Function(f) f.Text = "Delete").DialogResult = DialogResult.No
+                                End Sub
+        Answer.Start()
         Main.trvBookmarks.SelectedNode = NodeAt("Alpha")
+        Main.DeleteToolStripMenuItem.PerformClick()
+        Assert.True(File.Exists(Root & "/Alpha.url"))
+        My.Settings.WarnOnDelete = False
         Main.DeleteToolStripMenuItem.PerformClick()
         Assert.False(File.Exists(Root & "/Alpha.url"))
         Main.trvBookmarks.SelectedNode = NodeAt("Work")
