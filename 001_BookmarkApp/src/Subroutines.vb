@@ -18,9 +18,8 @@ Module Subroutines
         For Each f In Directory.GetFiles(ParentFolder)
             Dim node As New TreeNode
             node.Name = f
-            ' Trim strips these characters from both ends, so "C:\Bookmarks\News.url" becomes
-            ' "\News.url", then "News.ur", "News.u", "News." and finally "News".
-            node.Text = f.Remove(0, ParentFolder.Length).Trim("l", "\", "/").Trim("r").Trim("u").Trim(".")
+            ' The shown name is the file's name without ".url": "C:\Bookmarks\News.url" gives "News".
+            node.Text = Path.GetFileNameWithoutExtension(f)
             If f.EndsWith("url") Then
                 RootNode.Nodes.Add(node)
             End If
@@ -68,7 +67,7 @@ Module Subroutines
         For Each f In Directory.GetFiles(Folder)
             Dim node As New TreeNode
             node.Name = f
-            node.Text = f.Remove(0, Folder.Length).Trim("l", "\", "/").Trim("r").Trim("u").Trim(".")
+            node.Text = Path.GetFileNameWithoutExtension(f)
             node.ImageIndex = 0
             node.SelectedImageIndex = 0
             If f.EndsWith("url") Then
@@ -133,7 +132,9 @@ Module Subroutines
     Public Sub LoadRecentMenu(ByVal RecentMenu As ToolStripMenuItem)
         Dim r As Integer
         For Each g In Words
-            RecentMenu.DropDownItems.Add(g.Remove(0, Directory.GetParent(g).ToString.Length).Trim("l", "\", "/").Trim("r").Trim("u").Trim(".")).Name = g.ToString
+            ' SaveRecentSite leaves blank lines at the end of recent.txt; the list stops at the first.
+            If g = "" Then Exit For
+            RecentMenu.DropDownItems.Add(Path.GetFileNameWithoutExtension(g)).Name = g.ToString
 
         Next
     End Sub

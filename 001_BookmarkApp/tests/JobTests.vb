@@ -3,7 +3,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Each job of BookmarkApp through frmMain's own handlers, on a new bookmarks folder:
-''' Alpha.url and notes.txt at the top, Work\Beta.url and Work\Deep\Gamma.url below.
+''' reddit.url and notes.txt at the top, Work\Beta.url and Work\Deep\Gamma.url below.
 ''' </summary>
 Public Class JobTests
     Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
@@ -13,7 +13,7 @@ Public Class JobTests
     Public Sub New()
         Directory.CreateDirectory(Root & "/Work/Deep")
         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
-        WriteBookmark(Root & "/Alpha.url", "http://127.0.0.1/a")
+        WriteBookmark(Root & "/reddit.url", "http://127.0.0.1/a")
         WriteBookmark(Root & "/Work/Beta.url", "http://127.0.0.1/b")
         WriteBookmark(Root & "/Work/Deep/Gamma.url", "http://127.0.0.1/c")
         File.WriteAllText(Root & "/notes.txt", "not a bookmark")
@@ -51,7 +51,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub TreeTrimsUrlLeavesOutOtherFilesAndNests()
-        Assert.Equal({"Work", "Alpha"}, TopNode.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+        Assert.Equal({"Work", "reddit"}, TopNode.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
         Assert.Equal({"Beta", "Deep"}, TopNode.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
         Assert.Equal("Gamma", TopNode.Nodes(0).Nodes(1).Nodes(0).Text)
         Main.trvBookmarks.SelectedNode = TopNode.Nodes(0).Nodes(0)
@@ -65,7 +65,7 @@ Public Class JobTests
         Main.trvBookmarks.SelectedNode = TopNode.Nodes(1)
         Main.tlsBtnOpen.PerformClick()
         Assert.Equal(TopNode.Nodes(1).Name, File.ReadAllLines(RecentFile)(0))
-        Assert.Equal("Alpha", Main.RecentToolStripMenuItem.DropDownItems(0).Text)
+        Assert.Equal({"reddit"}, Main.RecentToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray())
         Assert.True(File.Exists(Log))
     End Sub
 
@@ -106,13 +106,14 @@ Public Class JobTests
 
     <Fact>
     Public Sub RecentMenuIsNewestFirstAndCapped()
-        For Each Name In {"Alpha.url", "Work\Beta.url", "Work\Deep\Gamma.url"}
-            SaveRecentSite(Root & "\" & Name)
+        Dim Gamma As TreeNode = TopNode.Nodes(0).Nodes(1).Nodes(0)
+        For Each Node In {TopNode.Nodes(1), TopNode.Nodes(0).Nodes(0), Gamma}
+            SaveRecentSite(Node.Name)
         Next
         My.Settings.RecentBookmarksNumber = 2
         AddToRecentMenu(Main.RecentToolStripMenuItem)
         Assert.Equal({"Gamma", "Beta"}, Main.RecentToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray())
-        Assert.Equal(Root & "\Work\Deep\Gamma.url", Main.RecentToolStripMenuItem.DropDownItems(0).Name)
+        Assert.Equal(Gamma.Name, Main.RecentToolStripMenuItem.DropDownItems(0).Name)
     End Sub
 
     <Fact>
@@ -138,8 +139,8 @@ Public Class JobTests
     <Fact>
     Public Sub MoveTakesABookmarkAndAFolder()
         MoveSelectedTo(TopNode.Nodes(1), "/Work/Deep")
-        Assert.True(File.Exists(Root & "/Work/Deep/Alpha.url"))
-        Assert.False(File.Exists(Root & "/Alpha.url"))
+        Assert.True(File.Exists(Root & "/Work/Deep/reddit.url"))
+        Assert.False(File.Exists(Root & "/reddit.url"))
         MoveSelectedTo(TopNode.Nodes(0).Nodes(1), "/")
         Assert.True(File.Exists(Root & "/Deep/Gamma.url"))
         Assert.Equal({"Deep", "Work"}, TopNode.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).OrderBy(Function(t) t).ToArray())
@@ -156,10 +157,10 @@ Public Class JobTests
         Answer.Start()
         Main.trvBookmarks.SelectedNode = TopNode.Nodes(1)
         Main.DeleteToolStripMenuItem.PerformClick()
-        Assert.True(File.Exists(Root & "/Alpha.url"))
+        Assert.True(File.Exists(Root & "/reddit.url"))
         My.Settings.WarnOnDelete = False
         Main.DeleteToolStripMenuItem.PerformClick()
-        Assert.False(File.Exists(Root & "/Alpha.url"))
+        Assert.False(File.Exists(Root & "/reddit.url"))
         Main.trvBookmarks.SelectedNode = TopNode.Nodes(0)
         Main.tlsBtnDelete.PerformClick()
         Assert.False(Directory.Exists(Root & "/Work"))

@@ -25,9 +25,8 @@ Namespace My
         End Sub
 
         Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Global.Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
-            MessageBox.Show(My.Application.Info.ProductName & " has had an unexpected error and has been forced to close. If you can recreate this error, please email the developers with the log which as been saved on your desktop.", "Error Number: " & Err.Number.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
-            ' The log is written only after the user dismisses the message box.
             LogError(e.Exception.ToString)
+            MessageBox.Show(My.Application.Info.ProductName & " has had an unexpected error and has been forced to close. If you can recreate this error, please email the developers with the log which as been saved on your desktop.", "Error Number: " & Err.Number.ToString, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Sub
 
     End Class
