@@ -4,6 +4,8 @@
 ''' </summary>
 Public Class frmMain
     Dim ExitRequested As Boolean = False
+    ' Under X the window still reads Minimized while Show brings it back from the tray.
+    Dim Restoring As Boolean = False
 
     ''' <summary>
     ''' Startup has already written Bookmarks.xml, so the tree is loaded from it here.
@@ -99,6 +101,7 @@ Public Class frmMain
     Private Sub SearchBookmarks(ByVal Duplicates As Boolean)
         FindingDuplicates = Duplicates
         frmProgress.Show()
+        Application.DoEvents()
         frmSearchDuplicates.Show()
         frmProgress.Close()
     End Sub
@@ -138,15 +141,17 @@ Public Class frmMain
     End Sub
 
     Private Sub frmMain_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        If Me.WindowState = FormWindowState.Minimized AndAlso My.Settings.EnableTray AndAlso My.Settings.MinToTray Then
+        If Me.WindowState = FormWindowState.Minimized AndAlso My.Settings.EnableTray AndAlso My.Settings.MinToTray AndAlso Not Restoring Then
             Me.Hide()
         End If
     End Sub
 
     Private Sub icoTray_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles icoTray.MouseClick
+        Restoring = True
         Me.Show()
         Me.WindowState = FormWindowState.Normal
         Me.Activate()
+        Restoring = False
     End Sub
 
     ''' <summary>

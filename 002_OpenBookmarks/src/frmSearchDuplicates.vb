@@ -13,8 +13,7 @@ Public Class frmSearchDuplicates
     End Sub
 
     ''' <summary>
-    ''' Only non-folder children are handled here; folder elements are neither checked nor descended
-    ''' into.
+    ''' Non-folder children are checked here; folder elements are descended into.
     ''' </summary>
     Public Sub GoThroughAllBookmarks(ByVal inXmlNode As XmlNode, ByVal FindingDuplicates As Boolean)
         ' This is always True, so the ElseIf branch is taken whenever FindingDuplicates is True.
@@ -24,14 +23,14 @@ Public Class frmSearchDuplicates
             For intCounter = 0 To inXmlNode.ChildNodes.Count - 1
                 Dim xmlChildNode As XmlNode = inXmlNode.ChildNodes.Item(intCounter)
                 Dim BookmarkPath As TreeNode = New TreeNode
+                GoThroughAllBookmarks(xmlChildNode, FindingDuplicates)
                 If Not xmlChildNode.Name = "folder" Then
                     'Allow for items with the same name in different locations of bookmark tree
                     BookmarkPath.Name = xmlChildNode.Attributes.Item(1).Value & "\" & xmlChildNode.Attributes.Item(0).Value
                     BookmarkPath.Text = xmlChildNode.Attributes.Item(0).Value
                     If FindingDuplicates = False Then
                     ElseIf FindingDuplicates = StartSearchingForDuplicates Then
-                        ' Duplicates are sought only under this bookmark's parent, and Continue
-                        ' For skips descending into the bookmark itself.
+                        ' Duplicates are sought only under this bookmark's parent.
                         SearchForDuplicates(inXmlNode, BookmarkPath.Name, BookmarkPath.Text)
                         Continue For
                     Else
@@ -40,7 +39,6 @@ Public Class frmSearchDuplicates
                     ' The dead-link scan covers all of inXmlNode, and it runs once for each
                     ' non-folder child.
                     SearchForDeadLinks(inXmlNode)
-                    GoThroughAllBookmarks(xmlChildNode, FindingDuplicates)
                 End If
             Next
         End If

@@ -70,6 +70,15 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub StartWithAMissingFolderShowsTheErrorInTheStatusStrip()
+        My.Settings.FirstRun = False
+        FavoritesFolder = Root & "/Gone"
+        Main.tlsBtnStatus.Text = ""
+        GetType(My.MyApplication).GetMethod("MyApplication_Startup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(My.Application, {Nothing, Nothing})
+        Assert.StartsWith("Error: ", Main.tlsBtnStatus.Text)
+    End Sub
+
+    <Fact>
     Public Sub TreeShowsFoldersAndTrimmedBookmarksOnly()
         Assert.Equal({"Alpha", "Empty", "Work"}, Texts(NodeAt()))
         Assert.Equal({"Beta", "Deep"}, Texts(NodeAt("Work")))
@@ -230,11 +239,13 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub FindDuplicatesListsEachOnceAndOkDeletesTheSelected()
+        WriteBookmark(Root & "/Work/BetaCopy.url", "https://127.0.0.1/b")
+        AccessBookmarks.GetDirectoryStructure(Root)
         Main.FindDuplicatesToolStripMenuItem.PerformClick()
         Dim Search As frmSearchDuplicates = My.Forms.frmSearchDuplicates
         Assert.False(My.Forms.frmProgress.Visible)
         Dim Listed = Search.lstviewDuplicates.Items.Cast(Of ListViewItem).Select(Function(i) i.Name).OrderBy(Function(n) n).ToArray()
-        Assert.Equal({Root & "/Work/Deep\Gamma.url", Root & "\Alpha.url"}.OrderBy(Function(n) n).ToArray(), Listed)
+        Assert.Equal({Root & "/Work/Deep\Gamma.url", Root & "\Alpha.url", Root & "/Work\Beta.url", Root & "/Work\BetaCopy.url"}.OrderBy(Function(n) n).ToArray(), Listed)
         Search.lstviewDuplicates.Items(Root & "/Work/Deep\Gamma.url").Selected = True
         Search.btnOK.PerformClick()
         Assert.False(File.Exists(Root & "/Work/Deep/Gamma.url"))

@@ -20,15 +20,13 @@ Partial Friend Class MyApplication
             AccessBookmarks.GetDirectoryStructure(FavoritesFolder)
             ' Skipped when loading the folder fails, so the recent menu stays empty.
             AddToRecentMenu(frmMain.RecentToolStripMenuItem)
+            frmMain.fsWatcher.Path = Path.GetFullPath(FavoritesFolder)
         Catch ex As Exception
             frmMain.tlsBtnStatus.Text = "Error: " & Err.Description
         End Try
         'Set the location of the toolbar and menu strip
         frmMain.mnuMain.Location = My.Settings.MenuPosition
         frmMain.tlsBktoolbar.Location = My.Settings.ToolbarPosition
-        ' FileSystemWatcher.Path rejects an empty or missing folder, and this runs outside the Try
-        ' above.
-        frmMain.fsWatcher.Path = Path.GetFullPath(FavoritesFolder)
         'Show the notify icon
         frmMain.icoTray.Visible = My.Settings.EnableTray
         'Hide the dead bookmark search if experimental features are not enabled
