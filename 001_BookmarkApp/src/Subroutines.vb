@@ -130,7 +130,6 @@ Module Subroutines
         End Try
     End Sub
     Public Sub LoadRecentMenu(ByVal RecentMenu As ToolStripMenuItem)
-        Dim r As Integer
         For Each g In Words
             ' SaveRecentSite leaves blank lines at the end of recent.txt; the list stops at the first.
             If g = "" Then Exit For
