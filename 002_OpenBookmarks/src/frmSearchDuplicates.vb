@@ -30,15 +30,13 @@ Public Class frmSearchDuplicates
                     BookmarkPath.Text = xmlChildNode.Attributes.Item(0).Value
                     If FindingDuplicates = False Then
                     ElseIf FindingDuplicates = StartSearchingForDuplicates Then
-                        ' Duplicates are sought only under this bookmark's parent.
-                        SearchForDuplicates(inXmlNode, BookmarkPath.Name, BookmarkPath.Text)
+                        ' Each bookmark is compared with the whole tree.
+                        SearchForDuplicates(inXmlNode.OwnerDocument.DocumentElement, BookmarkPath.Name, BookmarkPath.Text)
                         Continue For
                     Else
                         Continue For
                     End If
-                    ' The dead-link scan covers all of inXmlNode, and it runs once for each
-                    ' non-folder child.
-                    SearchForDeadLinks(inXmlNode)
+                    SearchForDeadLinks(xmlChildNode)
                 End If
             Next
         End If
@@ -77,30 +75,23 @@ Public Class frmSearchDuplicates
         End If
     End Sub
 
-    Public Sub SearchForDeadLinks(ByVal inXmlNode As XmlNode)
-        If inXmlNode.HasChildNodes Then
-            Dim intCounter As Integer
-            For intCounter = 0 To inXmlNode.ChildNodes.Count - 1
-                Dim xmlChildNode As XmlNode = inXmlNode.ChildNodes.Item(intCounter)
-                Dim FindDeadLink As TreeNode = New TreeNode
-                If Not xmlChildNode.Name = "folder" Then
-                    'Allow for items with the same name in different locations of bookmark tree
-                    FindDeadLink.Name = xmlChildNode.Attributes.Item(1).Value & "\" & xmlChildNode.Attributes.Item(0).Value
-                    FindDeadLink.Text = xmlChildNode.Attributes.Item(0).Value
+    ''' <summary>
+    ''' Pings the host of the one bookmark that GoThroughAllBookmarks hands in.
+    ''' </summary>
+    Public Sub SearchForDeadLinks(ByVal xmlChildNode As XmlNode)
+        Dim FindDeadLink As TreeNode = New TreeNode
+        'Allow for items with the same name in different locations of bookmark tree
+        FindDeadLink.Name = xmlChildNode.Attributes.Item(1).Value & "\" & xmlChildNode.Attributes.Item(0).Value
+        FindDeadLink.Text = xmlChildNode.Attributes.Item(0).Value
 
-                    Dim Website As String = AccessBookmarks.ReadBookmark(FindDeadLink.Name)
-                    Dim BookmarkPath As String = FindDeadLink.Name
-                    Dim Response As Boolean
-                    Dim HostName As String = GetHostName(Website)
-                    ' Only the host is pinged; the page itself is never requested.
-                    Response = My.Computer.Network.Ping(HostName)
-                    If Response = False Then
-                        ' The Name column shows the host name here, not the bookmark title.
-                        AddToListView(BookmarkPath, HostName, HostName)
-                    End If
-                End If
-                SearchForDeadLinks(xmlChildNode)
-            Next
+        Dim Website As String = AccessBookmarks.ReadBookmark(FindDeadLink.Name)
+        Dim BookmarkPath As String = FindDeadLink.Name
+        Dim Response As Boolean
+        Dim HostName As String = GetHostName(Website)
+        ' Only the host is pinged; the page itself is never requested.
+        Response = My.Computer.Network.Ping(HostName)
+        If Response = False Then
+            AddToListView(BookmarkPath, HostName, FindDeadLink.Text)
         End If
     End Sub
 

@@ -239,13 +239,13 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub FindDuplicatesListsEachOnceAndOkDeletesTheSelected()
-        WriteBookmark(Root & "/Work/BetaCopy.url", "https://127.0.0.1/b")
+        WriteBookmark(Root & "/Empty/BetaCopy.url", "https://127.0.0.1/b")
         AccessBookmarks.GetDirectoryStructure(Root)
         Main.FindDuplicatesToolStripMenuItem.PerformClick()
         Dim Search As frmSearchDuplicates = My.Forms.frmSearchDuplicates
         Assert.False(My.Forms.frmProgress.Visible)
         Dim Listed = Search.lstviewDuplicates.Items.Cast(Of ListViewItem).Select(Function(i) i.Name).OrderBy(Function(n) n).ToArray()
-        Assert.Equal({Root & "/Work/Deep\Gamma.url", Root & "\Alpha.url", Root & "/Work\Beta.url", Root & "/Work\BetaCopy.url"}.OrderBy(Function(n) n).ToArray(), Listed)
+        Assert.Equal({Root & "/Work/Deep\Gamma.url", Root & "\Alpha.url", Root & "/Work\Beta.url", Root & "/Empty\BetaCopy.url"}.OrderBy(Function(n) n).ToArray(), Listed)
         Search.lstviewDuplicates.Items(Root & "/Work/Deep\Gamma.url").Selected = True
         Search.btnOK.PerformClick()
         Assert.False(File.Exists(Root & "/Work/Deep/Gamma.url"))
@@ -254,10 +254,14 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub FindDeadBookmarksListsNothingWhenTheHostAnswers()
+    Public Sub FindDeadBookmarksListsEachDeadOneOnceUnderItsName()
+        WriteBookmark(Root & "/Dead.url", "http://0.0.0.1/")
+        WriteBookmark(Root & "/Work/Dead2.url", "http://0.0.0.1/dead2")
+        AccessBookmarks.GetDirectoryStructure(Root)
         Main.FindDeadBookmarksToolStripMenuItem.PerformClick()
         Assert.Equal("Done!", My.Forms.frmSearchDuplicates.lblStatus.Text)
-        Assert.Equal(0, My.Forms.frmSearchDuplicates.lstviewDuplicates.Items.Count)
+        Dim Listed = My.Forms.frmSearchDuplicates.lstviewDuplicates.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & " " & i.Name).OrderBy(Function(n) n).ToArray()
+        Assert.Equal({"Dead.url " & Root & "\Dead.url", "Dead2.url " & Root & "/Work\Dead2.url"}, Listed)
         My.Forms.frmSearchDuplicates.btnCancel.PerformClick()
     End Sub
 
