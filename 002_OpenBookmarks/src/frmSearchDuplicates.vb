@@ -36,7 +36,7 @@ Public Class frmSearchDuplicates
                     Else
                         Continue For
                     End If
-                    SearchForDeadLinks(xmlChildNode)
+                    SearchForDeadLinks(BookmarkPath.Name, BookmarkPath.Text)
                 End If
             Next
         End If
@@ -78,20 +78,14 @@ Public Class frmSearchDuplicates
     ''' <summary>
     ''' Pings the host of the one bookmark that GoThroughAllBookmarks hands in.
     ''' </summary>
-    Public Sub SearchForDeadLinks(ByVal xmlChildNode As XmlNode)
-        Dim FindDeadLink As TreeNode = New TreeNode
-        'Allow for items with the same name in different locations of bookmark tree
-        FindDeadLink.Name = xmlChildNode.Attributes.Item(1).Value & "\" & xmlChildNode.Attributes.Item(0).Value
-        FindDeadLink.Text = xmlChildNode.Attributes.Item(0).Value
-
-        Dim Website As String = AccessBookmarks.ReadBookmark(FindDeadLink.Name)
-        Dim BookmarkPath As String = FindDeadLink.Name
+    Public Sub SearchForDeadLinks(ByVal BookmarkPath As String, ByVal BookmarkName As String)
+        Dim Website As String = AccessBookmarks.ReadBookmark(BookmarkPath)
         Dim Response As Boolean
         Dim HostName As String = GetHostName(Website)
         ' Only the host is pinged; the page itself is never requested.
         Response = My.Computer.Network.Ping(HostName)
         If Response = False Then
-            AddToListView(BookmarkPath, HostName, FindDeadLink.Text)
+            AddToListView(BookmarkPath, HostName, BookmarkName)
         End If
     End Sub
 
