@@ -45,7 +45,7 @@ Module Subroutines
     Public Function SearchText(Wanted As String, TextFile As String) As String
         Dim reader As StreamReader = File.OpenText(TextFile)
         Dim CurrentString As String = reader.ReadLine
-        Do Until CurrentString = Nothing
+        Do Until CurrentString Is Nothing
             If CurrentString.IndexOf(Wanted) >= 0 Then
                 CurrentString = reader.ReadLine
                 Exit Do
@@ -71,7 +71,7 @@ Module Subroutines
     Public Sub SaveRecentSite(BookmarkFile As String)
 
         Dim RecentSitesFile As String = My.Application.Info.DirectoryPath + "\recent.txt"
-        Dim restOfText As String = File.ReadAllText(RecentSitesFile)
+        Dim restOfText As String = If(File.Exists(RecentSitesFile), File.ReadAllText(RecentSitesFile), "")
 
         Try
             FileOpen(1, RecentSitesFile, OpenMode.Output)
@@ -209,7 +209,7 @@ Module Subroutines
         If Website.StartsWith("http://") Then Website = Website.Remove(0, 7)
         If Website.StartsWith("https://") Then Website = Website.Remove(0, 8)
         For Each CurrentChar In Website
-            If CurrentChar = "/" Then
+            If CurrentChar = "/" Or CurrentChar = ":" Then
                 PositionOfSlash = Website.IndexOf(CurrentChar)
                 Website = Website.Remove(PositionOfSlash, Website.Length - PositionOfSlash)
                 Exit For

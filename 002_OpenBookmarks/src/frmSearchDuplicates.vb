@@ -82,8 +82,13 @@ Public Class frmSearchDuplicates
         Dim Website As String = AccessBookmarks.ReadBookmark(BookmarkPath)
         Dim Response As Boolean
         Dim HostName As String = GetHostName(Website)
-        ' Only the host is pinged; the page itself is never requested.
-        Response = My.Computer.Network.Ping(HostName)
+        ' Only the host is pinged; the page itself is never requested. A host that cannot be
+        ' looked up counts as dead.
+        Try
+            Response = My.Computer.Network.Ping(HostName)
+        Catch ex As Exception
+            Response = False
+        End Try
         If Response = False Then
             AddToListView(BookmarkPath, HostName, BookmarkName)
         End If

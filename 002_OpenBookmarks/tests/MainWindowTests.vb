@@ -120,6 +120,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub OpenRecordsTheSiteAndShowsTheMissingBrowser()
+        File.Delete(RecentFile)
         Main.trvBookmarks.SelectedNode = NodeAt("Alpha")
         Main.tlsBtnOpen.PerformClick()
         Assert.Equal(NodeAt("Alpha").Name, File.ReadAllLines(RecentFile)(0))
@@ -257,11 +258,13 @@ Public Class MainWindowTests
     Public Sub FindDeadBookmarksListsEachDeadOneOnceUnderItsName()
         WriteBookmark(Root & "/Dead.url", "http://0.0.0.1/")
         WriteBookmark(Root & "/Work/Dead2.url", "http://0.0.0.1/dead2")
+        WriteBookmark(Root & "/Typo.url", "http://127.0.0..1/")
+        WriteBookmark(Root & "/Port.url", "http://127.0.0.1:8080/app")
         AccessBookmarks.GetDirectoryStructure(Root)
         Main.FindDeadBookmarksToolStripMenuItem.PerformClick()
         Assert.Equal("Done!", My.Forms.frmSearchDuplicates.lblStatus.Text)
         Dim Listed = My.Forms.frmSearchDuplicates.lstviewDuplicates.Items.Cast(Of ListViewItem).Select(Function(i) i.Text & " " & i.Name).OrderBy(Function(n) n).ToArray()
-        Assert.Equal({"Dead.url " & Root & "\Dead.url", "Dead2.url " & Root & "/Work\Dead2.url"}, Listed)
+        Assert.Equal({"Dead.url " & Root & "\Dead.url", "Dead2.url " & Root & "/Work\Dead2.url", "Typo.url " & Root & "\Typo.url"}, Listed)
         My.Forms.frmSearchDuplicates.btnCancel.PerformClick()
     End Sub
 
