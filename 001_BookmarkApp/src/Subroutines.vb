@@ -37,11 +37,15 @@ Module Subroutines
                 TopNode.SelectedImageIndex = 1
                 ParentNode.Nodes.Add(TopNode)
 
-                LoadBookmarks(Folder, TopNode)
+                ' A folder that cannot be read stays empty; the folders after it are still loaded.
+                Try
+                    LoadBookmarks(Folder, TopNode)
 
-                If (Directory.GetDirectories(Folder)) IsNot Nothing Then
-                    LoadFolders(Folder, Display, TopNode)
-                End If
+                    If (Directory.GetDirectories(Folder)) IsNot Nothing Then
+                        LoadFolders(Folder, Display, TopNode)
+                    End If
+                Catch ex As Exception
+                End Try
             Next
         Catch ex As Exception
 
@@ -82,13 +86,13 @@ Module Subroutines
         LineToSearch = "[InternetShortcut]"
         Dim sr As StreamReader = File.OpenText(BookmarkFile)
         URL = sr.ReadLine()
-        ' VB compares Nothing as an empty string, so a blank line also ends the search and is
-        ' returned.
-        Do While Not URL = Nothing
+        Do While URL IsNot Nothing
             If URL.IndexOf(LineToSearch) >= 0 Then
-                ' Assumes the "URL=" line comes right after the section header; Remove(0, 4) drops
-                ' that four-character prefix.
-                URL = sr.ReadLine().Remove(0, 4)
+                ' Other keys may come before the "URL=" line; Remove(0, 4) drops that prefix.
+                Do
+                    URL = sr.ReadLine()
+                Loop Until URL Is Nothing OrElse URL.StartsWith("URL=")
+                If URL IsNot Nothing Then URL = URL.Remove(0, 4)
                 Exit Do
             Else
                 URL = sr.ReadLine()
@@ -100,7 +104,7 @@ Module Subroutines
     Public Sub SaveRecentSite(ByVal BookmarkFile As String)
         Dim RecentFile As String = My.Application.Info.DirectoryPath & "\recent.txt"
         ' Read the old list before FileOpen in Output mode truncates the file.
-        Dim temp As String = File.ReadAllText(RecentFile)
+        Dim temp As String = If(File.Exists(RecentFile), File.ReadAllText(RecentFile), "")
         Try
             FileOpen(1, RecentFile, OpenMode.Output)
             ' The newest site goes first, so the menu reads the most recent entries.
@@ -145,7 +149,8 @@ Module Subroutines
 
     End Sub
     Public Sub ImportInternetExplorerBookmarks(ByVal BookmarksLocation As String)
-        Dim InternetExplorerBookmarksLocation As String = Environment.GetEnvironmentVariable("HOMEDRIVE") & "\" & Environment.GetEnvironmentVariable("HOMEPATH") + "\Favorites"
+        ' HOMEPATH begins with a separator, and the bookmarks folder ends with one.
+        Dim InternetExplorerBookmarksLocation As String = Environment.GetEnvironmentVariable("HOMEDRIVE") & Environment.GetEnvironmentVariable("HOMEPATH") + "\Favorites\"
         ' Skip the copy when the target already is the Favorites folder; existing files are
         ' overwritten.
         If (BookmarksLocation <> InternetExplorerBookmarksLocation) Then

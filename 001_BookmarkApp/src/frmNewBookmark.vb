@@ -37,8 +37,10 @@ Public Class frmNewBookmark
       'If we get any errors, log them
     Catch ex As Exception
 
-      ' Errors are only logged. The form still closes and the tree still refreshes afterwards.
+      ' Errors are logged and shown, and the form stays open so the name or folder can be changed.
       LogError(ex.ToString)
+      MessageBox.Show("The bookmark could not be created: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+      Exit Sub
 
     End Try
 

@@ -56,10 +56,13 @@ Public Class JobTests
         Assert.Equal("Gamma", TopNode.Nodes(0).Nodes(1).Nodes(0).Text)
         Main.trvBookmarks.SelectedNode = TopNode.Nodes(0).Nodes(0)
         Assert.Equal("http://127.0.0.1/b", ReadBookmark(Main.trvBookmarks))
+        File.WriteAllText(Root & "/Work/Beta.url", "[DEFAULT]" & vbCrLf & "BASEURL=http://127.0.0.1/base" & vbCrLf & vbCrLf & "[InternetShortcut]" & vbCrLf & "IDList=" & vbCrLf & "URL=http://127.0.0.1/b" & vbCrLf)
+        Assert.Equal("http://127.0.0.1/b", ReadBookmark(Main.trvBookmarks))
     End Sub
 
     <Fact>
     Public Sub OpenRecordsTheSiteAndLogsTheMissingBrowser()
+        File.Delete(RecentFile)
         Dim Log As String = My.Computer.FileSystem.SpecialDirectories.Desktop & "/" & My.Application.Info.ProductName & "ErrorLog.txt"
         File.Delete(Log)
         Main.trvBookmarks.SelectedNode = TopNode.Nodes(1)
@@ -119,10 +122,23 @@ Public Class JobTests
     <Fact>
     Public Sub NewBookmarkWritesTheShortcutInTheChosenFolder()
         Main.NewBookmarkToolStripMenuItem.PerformClick()
+        Dim Told As Boolean = False
+        Dim Answer As New Timer With {.Interval = 200}
+        AddHandler Answer.Tick, Sub()
+                                    Answer.Stop()
+                                    Told = True
+                                    Application.OpenForms.Cast(Of Form).First(Function(f) f.Text = "Add Bookmark" AndAlso f IsNot My.Forms.frmNewBookmark).DialogResult = DialogResult.OK
+                                End Sub
         With My.Forms.frmNewBookmark
-            .txtNewBookmarkName.Text = "Docs"
+            .txtNewBookmarkName.Text = "Docs/Old"
             .txtNewBookmarkWebsite.Text = "http://127.0.0.1/docs"
             .cmbFolders.SelectedIndex = 0
+            Answer.Start()
+            .btnSubmit.PerformClick()
+            Answer.Stop()
+            Assert.True(Told)
+            Assert.True(.Visible)
+            .txtNewBookmarkName.Text = "Docs"
             .btnSubmit.PerformClick()
         End With
         Assert.Equal({"[InternetShortcut]", "URL=http://127.0.0.1/docs"}, File.ReadAllLines(Root & "/Work/Docs.url").Where(Function(l) l <> "").ToArray())
@@ -182,7 +198,7 @@ Public Class JobTests
         Assert.Equal("Links", TopNode.Nodes(0).Text)
         Dim Copies As Integer = 0
         AddHandler My.Forms.frmImportProgress.Load, Sub() Copies += 1
-        FavoritesFolder = "\" & Home & "\Favorites"
+        FavoritesFolder = Home & "\Favorites\"
         ImportInternetExplorerBookmarks(FavoritesFolder)
         Assert.Equal(0, Copies)
     End Sub
