@@ -169,11 +169,11 @@ Module Subroutines
     End Sub
 
     Public Sub LoadFoldersComboBox(ParentFolder As String, Display As ComboBox)
-        Dim Load As String
-        For Each Load In Directory.GetDirectories(ParentFolder)
-            Display.Items.Add(Load.Remove(0, FavoritesFolder.Length))
-            If Directory.GetDirectories(Load) IsNot Nothing Then _
-                LoadFoldersComboBox(Load, Display)
+        Dim Folder As String
+        For Each Folder In Directory.GetDirectories(ParentFolder)
+            Display.Items.Add(Folder.Remove(0, FavoritesFolder.Length))
+            If Directory.GetDirectories(Folder) IsNot Nothing Then _
+                LoadFoldersComboBox(Folder, Display)
         Next
     End Sub
 
@@ -205,13 +205,13 @@ Module Subroutines
 
     Public Function GetHostName(Website As String) As String
         Dim CurrentChar As Char = "/"
-        Dim PositionOfSlash As Integer
+        Dim PositionOfSeparator As Integer
         If Website.StartsWith("http://") Then Website = Website.Remove(0, 7)
         If Website.StartsWith("https://") Then Website = Website.Remove(0, 8)
         For Each CurrentChar In Website
             If CurrentChar = "/" Or CurrentChar = ":" Then
-                PositionOfSlash = Website.IndexOf(CurrentChar)
-                Website = Website.Remove(PositionOfSlash, Website.Length - PositionOfSlash)
+                PositionOfSeparator = Website.IndexOf(CurrentChar)
+                Website = Website.Remove(PositionOfSeparator, Website.Length - PositionOfSeparator)
                 Exit For
             End If
         Next

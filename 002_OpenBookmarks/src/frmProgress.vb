@@ -7,7 +7,7 @@ Public Class frmProgress
         pgsBookmarks.Value += 1
     End Sub
 
-    Private Sub frmImportProgress_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmProgress_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         tmrProgress.Start()
     End Sub
 End Class
