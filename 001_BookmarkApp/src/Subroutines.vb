@@ -124,7 +124,7 @@ Module Subroutines
             Dim s As String = sr.ReadLine()
             ' Stops at end of file or after RecentBookmarksNumber entries, whichever comes first.
             Do While (Not s Is Nothing) And r < My.Settings.RecentBookmarksNumber
-                Words.Add(s.ToString)
+                Words.Add(s)
                 s = sr.ReadLine()
                 r = r + 1
             Loop
@@ -137,7 +137,7 @@ Module Subroutines
         For Each g In Words
             ' SaveRecentSite leaves blank lines at the end of recent.txt; the list stops at the first.
             If g = "" Then Exit For
-            RecentMenu.DropDownItems.Add(Path.GetFileNameWithoutExtension(g)).Name = g.ToString
+            RecentMenu.DropDownItems.Add(Path.GetFileNameWithoutExtension(g)).Name = g
 
         Next
     End Sub

@@ -101,7 +101,7 @@ Module Subroutines
             Dim reader As StreamReader = File.OpenText(FileName)
             Dim CurrentRecentString As String = reader.ReadLine
             Do While CurrentRecentString <> Nothing And ItemsNumber < My.Settings.RecentBookmarksNumber
-                Words.Add(CurrentRecentString.ToString)
+                Words.Add(CurrentRecentString)
                 CurrentRecentString = reader.ReadLine
                 ItemsNumber += 1
             Loop
@@ -130,9 +130,7 @@ Module Subroutines
             doc.Load("Bookmarks.xml")
             Display.Nodes.Clear()
             Display.Nodes.Add(TopLevelNode)
-            Dim TempNode As New TreeNode
-            TempNode = Display.TopNode
-            AddNode(doc.DocumentElement, TempNode)
+            AddNode(doc.DocumentElement, Display.TopNode)
             Display.TopNode.Expand()
 
         Catch x As XmlException
@@ -179,10 +177,10 @@ Module Subroutines
 
     'Error handling/////////////////////
 
-    Public Sub LogError([e] As String)
+    Public Sub LogError(e As String)
         Dim LogPath As String = My.Application.Info.DirectoryPath + "/" + My.Application.Info.ProductName +
                                 "ErrorLog.log"
-        File.WriteAllText(LogPath, [e])
+        File.WriteAllText(LogPath, e)
     End Sub
 
     Public Sub ShowError(ErrorDescription As String, ErrorDetails As String, ErrorNumber As Integer)

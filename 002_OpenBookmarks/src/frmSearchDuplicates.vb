@@ -109,10 +109,9 @@ Public Class frmSearchDuplicates
     End Sub
 
     Public Function CheckIfBookmarkAlreadyFlagged(ByVal Bookmark As String) As Boolean
-        Dim NewItem As New ListViewItem
-        Dim lstviewItems As ListView.ListViewItemCollection = lstviewDuplicates.Items
-        For Each NewItem In lstviewItems
-            If NewItem.Name = Bookmark Then
+        Dim Item As ListViewItem
+        For Each Item In lstviewDuplicates.Items
+            If Item.Name = Bookmark Then
                 Return True
             End If
         Next
